@@ -6,6 +6,8 @@ namespace WebControlLibrary1
 {
     public partial class WebCustomControl1 : WebControl
     {
+        private string text;
+
         public string Text
         {
             get { return text; }
