@@ -11,7 +11,7 @@ namespace CSharpTests
     public class Serve : IDisposable
     {
         public const int Port = 18080;
-        public const string Url = "http://localhost:18080/";
+        public static readonly string Url = "http://localhost:" + Port + "/";
         private readonly Process process;
 
         public Serve()
@@ -20,12 +20,11 @@ namespace CSharpTests
             while (!File.Exists(Path.Combine(root, "serve")))
                 root = Path.GetDirectoryName(root);
             process = Process.Start(new ProcessStartInfo(Path.Combine(root, "serve"), Port.ToString()) { UseShellExecute = false });
-            foreach (int port in new[] { Port, Port + 9000 })
-                for (int tries = 0; ; tries++)
-                {
-                    try { new TcpClient("127.0.0.1", port).Close(); break; }
-                    catch (SocketException) when (tries < 200) { Thread.Sleep(300); }
-                }
+            for (int tries = 0; ; tries++)
+            {
+                try { new TcpClient("127.0.0.1", Port).Close(); break; }
+                catch (SocketException) when (tries < 200) { Thread.Sleep(300); }
+            }
         }
 
         public void Dispose()

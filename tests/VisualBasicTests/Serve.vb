@@ -8,7 +8,7 @@ Public Class Serve
     Implements IDisposable
 
     Public Const Port As Integer = 18090
-    Public Const Url As String = "http://localhost:18090/"
+    Public Shared ReadOnly Url As String = "http://localhost:" & Port & "/"
     Private ReadOnly process As Process
 
     Public Sub New()
@@ -17,15 +17,13 @@ Public Class Serve
             root = Path.GetDirectoryName(root)
         End While
         process = Process.Start(New ProcessStartInfo(Path.Combine(root, "serve"), Port.ToString()) With {.UseShellExecute = False})
-        For Each listening As Integer In {Port, Port + 9000}
-            For tries As Integer = 0 To 200
-                Try
-                    Call New TcpClient("127.0.0.1", listening).Close()
-                    Exit For
-                Catch ex As SocketException
-                    Thread.Sleep(300)
-                End Try
-            Next
+        For tries As Integer = 0 To 200
+            Try
+                Call New TcpClient("127.0.0.1", Port).Close()
+                Exit For
+            Catch ex As SocketException
+                Thread.Sleep(300)
+            End Try
         Next
     End Sub
 
